@@ -21,6 +21,7 @@ Public Class Form1
 
         FileName = TextBox1.Text
         RichTextBox1.Text = ""
+        On Error GoTo errorHandler
         Dim reader As StreamReader = My.Computer.FileSystem.OpenTextFileReader(FileName)
         ' If the file has fewer than four lines, ReadLine returns Nothing. The field is then left
         ' empty and the editor still gets a vbCr for that line.
@@ -42,6 +43,9 @@ Public Class Form1
         FileLine = reader.ReadToEnd()
         RichTextBox1.Text &= FileLine
         reader.Close()
+        Exit Sub
+errorHandler:
+        MsgBox("Error # " & Err().Number & vbCr & Err().Description)
     End Sub
 
     Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
@@ -54,11 +58,13 @@ Public Class Form1
     ''' FileName first. The False argument replaces the file's contents instead of appending.
     ''' </summary>
     Sub SaveFile()
+        On Error GoTo errorHandler
         Dim writer As New StreamWriter(FileName, False)
-        ' WriteLine adds a line terminator after the text, so the saved file ends with one more
-        ' line break than the editor shows.
-        writer.WriteLine(RichTextBox1.Text)
+        writer.Write(RichTextBox1.Text)
         writer.Close()
+        Exit Sub
+errorHandler:
+        MsgBox("Error # " & Err().Number & vbCr & Err().Description)
     End Sub
 
     Private Sub ButtonSaveAs_Click(sender As Object, e As EventArgs) Handles ButtonSaveAs.Click
@@ -78,12 +84,16 @@ Public Class Form1
         sfd.Filter = "txt files (*.txt)|*.txt|All files (*.*)|*.*"
         sfd.FilterIndex = 1
         sfd.RestoreDirectory = True
+        On Error GoTo errorHandler
         If (sfd.ShowDialog() = DialogResult.OK) Then
             Dim FileName As String = sfd.FileName
             Dim writer As New StreamWriter(FileName, False)
             writer.WriteLine(TextBox1.Text)
             writer.Close()
         End If
+        Exit Sub
+errorHandler:
+        MsgBox("Error # " & Err().Number & vbCr & Err().Description)
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -91,21 +101,28 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Reloads both side panes. If the first path fails to open, the second pane is not read.
+    ''' Reloads both side panes. A path that fails to open shows its error and leaves its pane empty.
     ''' </summary>
     Sub reload()
+        On Error GoTo errorHandler
         FileName = TextBox6.Text
         RichTextBox2.Text = ""
         Dim reader As StreamReader = My.Computer.FileSystem.OpenTextFileReader(FileName)
         FileLine = reader.ReadToEnd()
         RichTextBox2.Text = FileLine
         reader.Close()
+secondPane:
         FileName = TextBox7.Text
         RichTextBox3.Text = ""
         reader = My.Computer.FileSystem.OpenTextFileReader(FileName)
         FileLine = reader.ReadToEnd()
         RichTextBox3.Text = FileLine
         reader.Close()
+        Exit Sub
+errorHandler:
+        MsgBox("Error # " & Err().Number & vbCr & Err().Description)
+        ' The second pane is still read when the first path fails.
+        If FileName <> TextBox7.Text Then Resume secondPane
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click

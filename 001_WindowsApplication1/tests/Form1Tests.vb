@@ -38,6 +38,14 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub QuickOpenOfAMissingFileShowsItsError()
+        Dim seen As New List(Of String)
+        Ui(Sub() Form.TextBox1.Text = Path.Combine(Folder, "missing.txt"))
+        Driver.Click(Form.ButtonQuickOpen, Driver.Note(seen))
+        Assert.StartsWith("WindowsApplication1: Error # 53" & vbCr, Assert.Single(seen))
+    End Sub
+
+    <Fact>
     Public Sub SaveReplacesTheFileInTextBox1()
         Dim file = NewFile("a.txt", "old text that is longer")
         Ui(Sub()
@@ -45,7 +53,12 @@ Public Class Form1Tests
                Form.RichTextBox1.Text = "new"
            End Sub)
         Driver.Click(Form.ButtonSave)
-        Assert.Equal("new" & Environment.NewLine, System.IO.File.ReadAllText(file))
+        Assert.Equal("new", System.IO.File.ReadAllText(file))
+        ' A folder that does not exist is named in a message, and the program goes on.
+        Dim seen As New List(Of String)
+        Ui(Sub() Form.TextBox1.Text = Path.Combine(Folder, "no", "such.txt"))
+        Driver.Click(Form.ButtonSave, Driver.Note(seen))
+        Assert.StartsWith("WindowsApplication1: Error # 76" & vbCr, Assert.Single(seen))
     End Sub
 
     <Fact>
@@ -58,7 +71,7 @@ Public Class Form1Tests
                                             Driver.Choose(file)(d)
                                         End Sub)
         Assert.Equal("txt files (*.txt)", types)
-        Assert.Equal("saved as" & Environment.NewLine, System.IO.File.ReadAllText(file))
+        Assert.Equal("saved as", System.IO.File.ReadAllText(file))
     End Sub
 
     ''' <summary>Two files, named in TextBox6 and TextBox7, and "edited" in the editor.</summary>
@@ -80,19 +93,29 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub ReloadShowsAMissingFilesErrorAndStillReadsTheOtherPane()
+        Dim seen As New List(Of String)
+        PaneFiles()
+        Ui(Sub() Form.TextBox6.Text = Path.Combine(Folder, "missing.txt"))
+        Driver.Click(Form.Button1, Driver.Note(seen))
+        Assert.StartsWith("WindowsApplication1: Error # 53" & vbCr, Assert.Single(seen))
+        Assert.Equal({"", "second"}, Ui(Function() {Form.RichTextBox2.Text, Form.RichTextBox3.Text}))
+    End Sub
+
+    <Fact>
     Public Sub SaveAs1WritesTheFirstPaneFileAndReloads()
         Dim files = PaneFiles()
         Driver.Click(Form.Button2)
-        Assert.Equal("edited" & Environment.NewLine, System.IO.File.ReadAllText(files(0)))
-        Assert.Equal({"edited" & Environment.NewLine, "second"}, Ui(Function() {Form.RichTextBox2.Text, Form.RichTextBox3.Text}))
+        Assert.Equal("edited", System.IO.File.ReadAllText(files(0)))
+        Assert.Equal({"edited", "second"}, Ui(Function() {Form.RichTextBox2.Text, Form.RichTextBox3.Text}))
     End Sub
 
     <Fact>
     Public Sub SaveAs2WritesTheSecondPaneFileAndReloads()
         Dim files = PaneFiles()
         Driver.Click(Form.Button3)
-        Assert.Equal("edited" & Environment.NewLine, System.IO.File.ReadAllText(files(1)))
-        Assert.Equal({"first", "edited" & Environment.NewLine}, Ui(Function() {Form.RichTextBox2.Text, Form.RichTextBox3.Text}))
+        Assert.Equal("edited", System.IO.File.ReadAllText(files(1)))
+        Assert.Equal({"first", "edited"}, Ui(Function() {Form.RichTextBox2.Text, Form.RichTextBox3.Text}))
     End Sub
 
     <Fact>

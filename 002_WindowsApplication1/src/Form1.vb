@@ -71,8 +71,13 @@ errorHandler:
     Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
         ' Writes to the path in TextBox1, then rereads so the five fields match what was written.
         FileName = TextBox1.Text
+        ' A failed save skips the reread, so the editor keeps its text.
+        On Error GoTo errorHandler
         Call SaveFile()
         Call Read()
+        Exit Sub
+errorHandler:
+        MsgBox("Error # " & Err().Number & vbCr & Err().Description, , "DalbeLor")
     End Sub
     Private Sub ButtonSaveAs_Click(sender As Object, e As EventArgs) Handles ButtonSaveAs.Click
         Dim SaveAs = New SaveFileDialog()
@@ -81,6 +86,7 @@ errorHandler:
         SaveAs.FilterIndex = 1
         SaveAs.RestoreDirectory = True
 
+        On Error GoTo errorHandler
         If SaveAs.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             ' TextBox1 keeps its old path, so a later Save or Reload still uses that path, and no
@@ -88,11 +94,14 @@ errorHandler:
             FileName = SaveAs.FileName
             Call SaveFile()
         End If
+        Exit Sub
+errorHandler:
+        MsgBox("Error # " & Err().Number & vbCr & Err().Description, , "DalbeLor")
     End Sub
     Sub SaveFile()
-        ' False overwrites any existing file; WriteLine adds a line break after the text.
+        ' False overwrites any existing file; a failure reaches the caller's error handler.
         Dim objWriter As New System.IO.StreamWriter(FileName, False)
-        objWriter.WriteLine(RichTextBox1.Text)
+        objWriter.Write(RichTextBox1.Text)
         objWriter.Close()
     End Sub
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged

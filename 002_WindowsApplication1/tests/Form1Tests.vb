@@ -69,8 +69,17 @@ Public Class Form1Tests
                Form.RichTextBox1.Text = "Green" & vbCr & "7"
            End Sub)
         Driver.Click(Form.ButtonSave)
-        Assert.Equal("Green" & vbCr & "7" & Environment.NewLine, System.IO.File.ReadAllText(file))
+        Assert.Equal("Green" & vbCr & "7", System.IO.File.ReadAllText(file))
         Assert.Equal({"Green", "7", "", "", ""}, Fields())
+        ' A folder that does not exist is named in a message, and the editor keeps its text.
+        Dim seen As New List(Of String)
+        Ui(Sub()
+               Form.TextBox1.Text = Path.Combine(Folder, "no", "such.txt")
+               Form.RichTextBox1.Text = "Blue"
+           End Sub)
+        Driver.Click(Form.ButtonSave, Driver.Note(seen))
+        Assert.StartsWith("DalbeLor: Error # 76" & vbCr, Assert.Single(seen))
+        Assert.Equal("Blue", Ui(Function() Form.RichTextBox1.Text))
     End Sub
 
     <Fact>
@@ -81,7 +90,7 @@ Public Class Form1Tests
                Form.RichTextBox1.Text = "Blue"
            End Sub)
         Driver.Click(Form.ButtonSaveAs, Driver.Choose(file))
-        Assert.Equal("Blue" & Environment.NewLine, System.IO.File.ReadAllText(file))
+        Assert.Equal("Blue", System.IO.File.ReadAllText(file))
         Assert.Equal("kept.txt", Ui(Function() Form.TextBox1.Text))
         Assert.Equal("", Ui(Function() Form.TextBoxLine1.Text))
     End Sub

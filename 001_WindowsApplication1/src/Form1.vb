@@ -12,9 +12,6 @@ Public Class Form1
         End If
     End Sub
     Private Sub ButtonRead_Click(sender As Object, e As EventArgs) Handles ButtonQuickOpen.Click
-        Dim FileName As String
-        FileName = TextBox1.Text
-
         Read()
     End Sub
     Sub Read()
@@ -86,8 +83,7 @@ errorHandler:
         sfd.RestoreDirectory = True
         On Error GoTo errorHandler
         If (sfd.ShowDialog() = DialogResult.OK) Then
-            Dim FileName As String = sfd.FileName
-            Dim writer As New StreamWriter(FileName, False)
+            Dim writer As New StreamWriter(sfd.FileName, False)
             writer.WriteLine(TextBox1.Text)
             writer.Close()
         End If

@@ -11,13 +11,11 @@ Public Class Form1
         OpenFile.RestoreDirectory = True
 
         If OpenFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim Selected As String = OpenFile.FileName
-            TextBox1.Text = Selected
+            TextBox1.Text = OpenFile.FileName
             Call Read()
         End If
     End Sub
     Private Sub ButtonReload_Click(sender As Object, e As EventArgs) Handles ButtonReload.Click
-        Dim Selected As String = TextBox1.Text
         Call Read()
     End Sub
     Sub Read()
